@@ -141,9 +141,9 @@ Public Class Form1
             dwCount = fDataNo
             Application.DoEvents()
 
-            ' Val turns empty or non-numeric text into 0, and the infinite quotient then throws on
-            ' conversion to Integer. For 15 kHz, 4000 / 15 = 266.67, stored as 267.
-            sys = 4000 / Val(tbxSamRate.Text)    '2007.09.04 Low speed sampling rate
+            ' Val turns empty or non-numeric text into 0; sys then stays 0, which the pacer refuses.
+            ' For 15 kHz, 4000 / 15 = 266.67, stored as 267.
+            If Val(tbxSamRate.Text) <> 0 Then sys = 4000 / Val(tbxSamRate.Text)    '2007.09.04 Low speed sampling rate
 
             'PCI-1002 AD pacer acquisition mode function
             wRetVal = P100X_AdMultiPacerF(fBuffer(0), fDataNo, sys)
@@ -203,6 +203,9 @@ Public Class Form1
                 ' This lets a Stop click be handled during drawing.
                 Application.DoEvents()  '2007.09.03
             Next i
+            bGerbera.Dispose()
+            spPen.Dispose()
+            sp1Pen.Dispose()
             bProcess = False
         End If
     End Sub

@@ -165,11 +165,14 @@ Public Class Form1Tests
     <Fact>
     Public Sub Tick_StopsTheScanWhenThePacerRefusesTheRate()
         WithForm(Sub(form)
-                     form.tbxSamRate.Text = "-15"
-                     form.btnActive.PerformClick()
-                     Assert.Equal("PCI-1002 AD Pacer Error!!!", CloseMessage(Sub() Pump(Function() form.btnActive.Text = "Active")))
-                     Assert.True(form.btnExit.Enabled)
-                     Assert.False(form.Timer1.Enabled)
+                     'An empty rate is read as 0 kHz
+                     For Each sRate In {"-15", ""}
+                         form.tbxSamRate.Text = sRate
+                         form.btnActive.PerformClick()
+                         Assert.Equal("PCI-1002 AD Pacer Error!!!", CloseMessage(Sub() Pump(Function() form.btnActive.Text = "Active")))
+                         Assert.True(form.btnExit.Enabled)
+                         Assert.False(form.Timer1.Enabled)
+                     Next
                  End Sub)
     End Sub
 
