@@ -158,7 +158,7 @@ Public Class Form1
             End If
 
             'Local variable
-            Dim bGerbera As Graphics
+            Dim gWave As Graphics
             Dim spPen As New Pen(Color.Red)        	    'Sensor 1 Row color
             Dim sp1Pen As New Pen(Color.Blue)           'Sensor 2 Row color
             Dim Yp1 As PointF                           'Sensor 1 Start
@@ -167,13 +167,13 @@ Public Class Form1
             Dim Yp4 As PointF 						    'Sensor 2 End
             Dim i As Integer
 
-            bGerbera = pbGB.CreateGraphics()            'Initial graphics fuction
+            gWave = pbGB.CreateGraphics()               'Initial graphics fuction
             Yp1 = New PointF(0, 0)
             Yp2 = New PointF(0, 0)
             Yp3 = New PointF(0, 0)
             Yp4 = New PointF(0, 0)
 
-            bGerbera.Clear(pbGB.BackColor)              'Clear picturebox(region of wave display)
+            gWave.Clear(pbGB.BackColor)                 'Clear picturebox(region of wave display)
             Yp1.X = 0                                   'Start point
             Yp3.X = 0
             ' Maps a voltage to a pixel row, 0 at the top of the 100-pixel box. For ±10, 0 V gives
@@ -187,13 +187,13 @@ Public Class Form1
                 'First channel draw line
                 Yp2.X = i * 4
                 Yp2.Y = 100 - (fBuffer(i) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
-                bGerbera.DrawLine(spPen, Yp1.X, Yp1.Y, Yp2.X, Yp2.Y)
+                gWave.DrawLine(spPen, Yp1.X, Yp1.Y, Yp2.X, Yp2.Y)
                 Yp1 = Yp2
 
                 'Second channel draw line
                 Yp4.X = i * 4
                 Yp4.Y = 100 - (fBuffer(i + fDataNo) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
-                bGerbera.DrawLine(sp1Pen, Yp3.X, Yp3.Y, Yp4.X, Yp4.Y)
+                gWave.DrawLine(sp1Pen, Yp3.X, Yp3.Y, Yp4.X, Yp4.Y)
                 Yp3 = Yp4
 
                 'Voltage display output 
@@ -203,7 +203,7 @@ Public Class Form1
                 ' This lets a Stop click be handled during drawing.
                 Application.DoEvents()  '2007.09.03
             Next i
-            bGerbera.Dispose()
+            gWave.Dispose()
             spPen.Dispose()
             sp1Pen.Dispose()
             bProcess = False
