@@ -160,7 +160,7 @@ Public Class Form1
             'Local variable
             Dim gWave As Graphics
             Dim spPen As New Pen(Color.Red)        	    'Sensor 1 Row color
-            Dim sp1Pen As New Pen(Color.Blue)           'Sensor 2 Row color
+            Dim spPen2 As New Pen(Color.Blue)           'Sensor 2 Row color
             Dim Yp1 As PointF                           'Sensor 1 Start
             Dim Yp2 As PointF                           'Sensor 1 End
             Dim Yp3 As PointF                           'Sensor 2 Start
@@ -193,7 +193,7 @@ Public Class Form1
                 'Second channel draw line
                 Yp4.X = i * 4
                 Yp4.Y = 100 - (fBuffer(i + fDataNo) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
-                gWave.DrawLine(sp1Pen, Yp3.X, Yp3.Y, Yp4.X, Yp4.Y)
+                gWave.DrawLine(spPen2, Yp3.X, Yp3.Y, Yp4.X, Yp4.Y)
                 Yp3 = Yp4
 
                 'Voltage display output 
@@ -205,7 +205,7 @@ Public Class Form1
             Next i
             gWave.Dispose()
             spPen.Dispose()
-            sp1Pen.Dispose()
+            spPen2.Dispose()
             bProcess = False
         End If
     End Sub
