@@ -182,8 +182,8 @@ Public Class Form1
             Yp1.Y = 100 - (fBuffer(0) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
             Yp3.Y = 100 - (fBuffer(fDataNo) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
 
-            ' Runs to fDataNo-1. At 4 pixels per step the last X is 396, inside the 400-wide box.
-            For i = 1 To 99
+            ' At 4 pixels per step the last X is 396, inside the 400-wide box.
+            For i = 1 To fDataNo - 1
                 'First channel draw line
                 Yp2.X = i * 4
                 Yp2.Y = 100 - (fBuffer(i) - Val(lblYdown.Text)) * 100 / (Val(lblYup.Text) - Val(lblYdown.Text))
